@@ -420,7 +420,7 @@ Public Class Form1
                         End If
                     Next
                 Next
-                nbMap.Save(SaveFileDialog2.FileName)
+                nbMap.Save(SaveFileDialog2.FileName, Imaging.ImageFormat.Bmp)
             End If
         Else
             MsgBox("Please create maze first")
@@ -430,9 +430,7 @@ Public Class Form1
         ' Control.MousePosition is used because the paint loop runs outside any mouse event, so
         ' there are no event coordinates to read. It gives screen coordinates, which are turned
         ' into picture coordinates here.
-        _mouseLocation.X = Control.MousePosition.X - PictureBox1.Location.X - Location.X - 100
-
-        _mouseLocation.Y = Control.MousePosition.Y - PictureBox1.Location.Y - Location.Y - 60
+        _mouseLocation = PictureBox1.PointToClient(Control.MousePosition)
     End Sub
 
     Private Sub AboutToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem1.Click

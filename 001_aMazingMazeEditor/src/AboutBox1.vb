@@ -1,0 +1,11 @@
+''' <summary>
+''' Help > About: the program's title and version.
+''' </summary>
+Public Class AboutBox1
+
+    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "About " & My.Application.Info.Title
+        LabelProductName.Text = My.Application.Info.Title
+        LabelVersion.Text = "Version " & My.Application.Info.Version.ToString
+    End Sub
+End Class
