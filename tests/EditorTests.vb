@@ -15,7 +15,7 @@ Public Class EditorTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        editor.Dispose()
+        If editor IsNot Nothing Then editor.Dispose()
         Directory.Delete(dir, True)
     End Sub
 
@@ -233,7 +233,6 @@ Public Class EditorTests
 
     <Fact>
     Public Sub Exit_EndsAtOnce()
-        editor = New Form1
         RunChild("Exit")
     End Sub
 End Class

@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports aMazing_Menu
 
 ''' <summary>
@@ -22,8 +21,8 @@ Public Class MenuTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         menu.Dispose()
-        For Each file In Directory.GetFiles(".", "*.aum").Concat({"options.txt"})
-            IO.File.Delete(file)
+        For Each name In Directory.GetFiles(".", "*.aum").Concat({"options.txt"})
+            File.Delete(name)
         Next
     End Sub
 

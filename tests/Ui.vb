@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports aMazing_Maze_Editor
 
 ' The tests drive real windows, and the editor keeps its maze in shared fields: one at a time.
