@@ -7,8 +7,8 @@ Imports System.IO
 Public Class Form2
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        For Each file As String In Directory.GetFiles(Directory.GetCurrentDirectory, "*.aum")
-            ListBox1.Items.Add(Path.GetFileName(file))
+        For Each maze As String In Directory.GetFiles(Directory.GetCurrentDirectory, "*.aum")
+            ListBox1.Items.Add(Path.GetFileName(maze))
         Next
         If File.Exists("options.txt") Then ListBox1.SelectedItem = File.ReadAllText("options.txt").Trim()
     End Sub

@@ -12,8 +12,8 @@ Public Class deletemaze
 
     Private Sub ListMazes()
         ListBox1.Items.Clear()
-        For Each file As String In Directory.GetFiles(Directory.GetCurrentDirectory, "*.aum")
-            ListBox1.Items.Add(Path.GetFileName(file))
+        For Each maze As String In Directory.GetFiles(Directory.GetCurrentDirectory, "*.aum")
+            ListBox1.Items.Add(Path.GetFileName(maze))
         Next
     End Sub
 
