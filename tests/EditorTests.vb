@@ -108,11 +108,19 @@ Public Class EditorTests
         editor.SaveToolStripMenuItem.PerformClick()
         Answer(Size(5, 5))
         editor.NewToolStripMenuItem.PerformClick()
+        Dim other As String = Path.Combine(dir, "other.aum")
+        editor.savedir = other
+        editor.SaveToolStripMenuItem.PerformClick()
 
         Answer(Choose(editor.OpenFileDialog1, saved))
         editor.OpenToolStripMenuItem.PerformClick()
         Assert.Equal({3, 2, 2, 4}, {Form1.x2, Form1.y2, Form1.grid(1, 0), Form1.grid(3, 2)})
         Assert.Equal(Color.Green.ToArgb(), CType(editor.PictureBox1.Image, Bitmap).GetPixel(30, 10).ToArgb())
+        ' Save after Open writes into the opened file and leaves the earlier one alone.
+        Form1.grid(0, 0) = 1
+        editor.SaveToolStripMenuItem.PerformClick()
+        Assert.Equal("5", File.ReadAllLines(other)(0))
+        Assert.Equal("1", File.ReadAllLines(saved)(2))
 
         Dim bad As String = Path.Combine(dir, "bad.aum")
         File.WriteAllLines(bad, {"151", "2"})

@@ -214,7 +214,7 @@ Public Class Form1
             If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
             If SaveFileDialog1.FileName <> "" Then
                 savedir = SaveFileDialog1.FileName
-                Dim sr As New System.IO.StreamWriter(System.IO.File.Open(SaveFileDialog1.FileName, IO.FileMode.OpenOrCreate))
+                Dim sr As New System.IO.StreamWriter(System.IO.File.Open(SaveFileDialog1.FileName, IO.FileMode.Create))
                 ' File format: width, height, then (x2 + 1) * (y2 + 1) cell codes, one per line,
                 ' with x in the outer loop. For example, a 10x8 maze gives 2 + 99 lines. Open
                 ' reads in the same order, so both must change together.
@@ -300,24 +300,26 @@ Public Class Form1
         If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         If OpenFileDialog1.FileName <> "" Then
             ' Read order must match the write order in Save and Save As.
-            Dim sr As New System.IO.StreamReader(System.IO.File.Open(OpenFileDialog1.FileName, IO.FileMode.Open))
-            Dim filex As Integer = CInt(sr.ReadLine)
-            Dim filey As Integer = CInt(sr.ReadLine)
-            ' The size is checked before x2 and y2 are touched, so a rejected file leaves the
-            ' current maze as it was.
-            If filex < 1 Or filey < 1 Or filex > grid.GetUpperBound(0) Or filey > grid.GetUpperBound(1) Then
-                sr.Close()
-                MsgBox("The maze file has an invalid size")
-                Return
-            End If
-            x2 = filex
-            y2 = filey
-            For oi = 0 To x2
-                For oj = 0 To y2
-                    grid(oi, oj) = CInt(sr.ReadLine)
+            Using sr As New System.IO.StreamReader(System.IO.File.Open(OpenFileDialog1.FileName, IO.FileMode.Open))
+                Dim filex As Integer = CInt(sr.ReadLine)
+                Dim filey As Integer = CInt(sr.ReadLine)
+                ' The size is checked before x2 and y2 are touched, so a rejected file leaves the
+                ' current maze as it was.
+                If filex < 1 Or filey < 1 Or filex > grid.GetUpperBound(0) Or filey > grid.GetUpperBound(1) Then
+                    sr.Close()
+                    MsgBox("The maze file has an invalid size")
+                    Return
+                End If
+                x2 = filex
+                y2 = filey
+                For oi = 0 To x2
+                    For oj = 0 To y2
+                        grid(oi, oj) = CInt(sr.ReadLine)
+                    Next
                 Next
-            Next
-            sr.Close()
+            End Using
+            ' Save now writes back into the opened file.
+            savedir = OpenFileDialog1.FileName
             'setup the image
             PictureBox1.Show()
             picenable = True
@@ -380,7 +382,7 @@ Public Class Form1
                 End If
             End If
             If savedir <> "" Then
-                Dim sr As New System.IO.StreamWriter(System.IO.File.Open(savedir, IO.FileMode.OpenOrCreate))
+                Dim sr As New System.IO.StreamWriter(System.IO.File.Open(savedir, IO.FileMode.Create))
                 sr.WriteLine(x2)
                 sr.WriteLine(y2)
                 For i = 0 To x2
@@ -421,6 +423,8 @@ Public Class Form1
                     Next
                 Next
                 nbMap.Save(SaveFileDialog2.FileName, Imaging.ImageFormat.Bmp)
+                g.Dispose()
+                nbMap.Dispose()
             End If
         Else
             MsgBox("Please create maze first")
@@ -547,7 +551,7 @@ Public Class Form1
                     If n > maxspace Then Exit While
                     carvex = walkerx
                     carvey = walkery
-                    direction = rng.Next(0, 3)
+                    direction = rng.Next(0, 4)
                     Do
                         W = 0
                         For d = 0 To 3
@@ -591,7 +595,7 @@ Public Class Form1
                         ' W = 0 means all four directions are blocked.
                         If W = 0 Then Exit Do
                         ' And 3 wraps the turned direction back into 0 to 3.
-                        direction = (direction + rng.Next(-1, 1)) And 3
+                        direction = (direction + rng.Next(-1, 2)) And 3
                         If max(direction) = 1 Then
                             For pathlength = 1 To i
                                 carvex = carvex + dx(direction)
