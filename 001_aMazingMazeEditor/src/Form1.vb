@@ -75,11 +75,11 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Handles MouseDown, not Click. While the left button is held it keeps polling the cursor and
+    ''' While the left button is held it keeps polling the cursor and
     ''' painting, so a drag paints every cell it passes. The loop ends only when MouseUp or
     ''' MouseLeave clears _mousedown.
     ''' </summary>
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+    Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         Dim brushcolor As Brush
         Dim doit As Byte = 0
         Dim g As Graphics = Graphics.FromImage(PictureBox1.Image)
@@ -463,9 +463,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' FormClosing handler despite its name. Setting Cancel keeps the editor open.
+    ''' Setting Cancel keeps the editor open.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim MsgBoxExit As MsgBoxResult
         MsgBoxExit = MsgBox("Are you sure you want to exit the maze editor? All unsaved work will be lost!", MsgBoxStyle.YesNo, "Are you sure?")
         If MsgBoxExit = MsgBoxResult.No Then
