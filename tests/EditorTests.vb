@@ -138,7 +138,7 @@ Public Class EditorTests
         Form1.grid(2, 1) = 3
         Dim file As String = Path.Combine(dir, "maze.bmp")
         Answer(Choose(editor.SaveFileDialog2, file))
-        editor.PrintToolStripMenuItem.PerformClick()
+        editor.SaveAsImageToolStripMenuItem.PerformClick()
 
         Using image As New Bitmap(file)
             Assert.Equal(Imaging.ImageFormat.Bmp, image.RawFormat)
@@ -156,7 +156,7 @@ Public Class EditorTests
         Answer(Noted(seen), Noted(seen), Noted(seen), Noted(seen))
         editor.SaveToolStripMenuItem.PerformClick()
         editor.SaveAsToolStripMenuItem.PerformClick()
-        editor.PrintToolStripMenuItem.PerformClick()
+        editor.SaveAsImageToolStripMenuItem.PerformClick()
         editor.CreateRandomMazeToolStripMenuItem.PerformClick()
         Assert.Equal({"MessageBoxForm", "MessageBoxForm", "MessageBoxForm", "MessageBoxForm"}, seen)
         Assert.Empty(Directory.GetFiles(dir))

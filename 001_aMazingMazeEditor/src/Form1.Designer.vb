@@ -28,7 +28,7 @@ Partial Class Form1
         Me.OpenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SaveAsImageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MazeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CreateMazeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -86,7 +86,7 @@ Partial Class Form1
         '
         'FIleToolStripMenuItem
         '
-        Me.FIleToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.SaveAsToolStripMenuItem, Me.PrintToolStripMenuItem, Me.ExitToolStripMenuItem})
+        Me.FIleToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem, Me.SaveAsToolStripMenuItem, Me.SaveAsImageToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.FIleToolStripMenuItem.Name = "FIleToolStripMenuItem"
         Me.FIleToolStripMenuItem.Size = New System.Drawing.Size(35, 20)
         Me.FIleToolStripMenuItem.Text = "File"
@@ -115,11 +115,11 @@ Partial Class Form1
         Me.SaveAsToolStripMenuItem.Size = New System.Drawing.Size(146, 22)
         Me.SaveAsToolStripMenuItem.Text = "Save As"
         '
-        'PrintToolStripMenuItem
+        'SaveAsImageToolStripMenuItem
         '
-        Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
-        Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(146, 22)
-        Me.PrintToolStripMenuItem.Text = "Save As Image"
+        Me.SaveAsImageToolStripMenuItem.Name = "SaveAsImageToolStripMenuItem"
+        Me.SaveAsImageToolStripMenuItem.Size = New System.Drawing.Size(146, 22)
+        Me.SaveAsImageToolStripMenuItem.Text = "Save As Image"
         '
         'ExitToolStripMenuItem
         '
@@ -285,7 +285,7 @@ Partial Class Form1
     Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MazeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CreateMazeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -398,7 +398,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
+    Private Sub SaveAsImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsImageToolStripMenuItem.Click
         If picenable = True Then
             If SaveFileDialog2.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
             If SaveFileDialog2.FileName <> "" Then
