@@ -14,7 +14,7 @@ Partial Class Form1
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents maze3d As System.Windows.Forms.Button
-    Friend WithEvents maze2 As System.Windows.Forms.Button
+    Friend WithEvents mazeExchange As System.Windows.Forms.Button
     Friend WithEvents MazeE As System.Windows.Forms.Button
     Friend WithEvents OP As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
@@ -35,7 +35,7 @@ Partial Class Form1
         Me.EX = New System.Windows.Forms.Button
         Me.OP = New System.Windows.Forms.Button
         Me.MazeE = New System.Windows.Forms.Button
-        Me.maze2 = New System.Windows.Forms.Button
+        Me.mazeExchange = New System.Windows.Forms.Button
         Me.maze3d = New System.Windows.Forms.Button
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.GroupBox1.SuspendLayout()
@@ -49,7 +49,7 @@ Partial Class Form1
         Me.GroupBox1.Controls.Add(Me.EX)
         Me.GroupBox1.Controls.Add(Me.OP)
         Me.GroupBox1.Controls.Add(Me.MazeE)
-        Me.GroupBox1.Controls.Add(Me.maze2)
+        Me.GroupBox1.Controls.Add(Me.mazeExchange)
         Me.GroupBox1.Controls.Add(Me.maze3d)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 120)
         Me.GroupBox1.Name = "GroupBox1"
@@ -102,14 +102,14 @@ Partial Class Form1
         Me.MazeE.TabIndex = 2
         Me.MazeE.Text = "Maze Editor"
         '
-        'maze2
+        'mazeExchange
         '
-        Me.maze2.Font = New System.Drawing.Font("Lucida Console", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.maze2.Location = New System.Drawing.Point(16, 65)
-        Me.maze2.Name = "maze2"
-        Me.maze2.Size = New System.Drawing.Size(320, 40)
-        Me.maze2.TabIndex = 1
-        Me.maze2.Text = "Maze Exchange"
+        Me.mazeExchange.Font = New System.Drawing.Font("Lucida Console", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.mazeExchange.Location = New System.Drawing.Point(16, 65)
+        Me.mazeExchange.Name = "mazeExchange"
+        Me.mazeExchange.Size = New System.Drawing.Size(320, 40)
+        Me.mazeExchange.TabIndex = 1
+        Me.mazeExchange.Text = "Maze Exchange"
         '
         'maze3d
         '

@@ -11,7 +11,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub maze2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mazeExchange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
 
@@ -31,7 +31,7 @@ Public Class Form1
         x.ShowDialog()
     End Sub
 
-    Private Sub maze2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maze2.Click
+    Private Sub mazeExchange_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mazeExchange.Click
         Process.Start("http://www.mazesite.example/mazeexchange")
         End
     End Sub
