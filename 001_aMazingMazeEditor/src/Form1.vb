@@ -306,7 +306,6 @@ Public Class Form1
                 ' The size is checked before x2 and y2 are touched, so a rejected file leaves the
                 ' current maze as it was.
                 If filex < 1 Or filey < 1 Or filex > grid.GetUpperBound(0) Or filey > grid.GetUpperBound(1) Then
-                    sr.Close()
                     MsgBox("The maze file has an invalid size")
                     Return
                 End If
